@@ -78,7 +78,7 @@ Public Class UploadForm
         CalMinFlow = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
         FlowMeterComm("UNIVERSAL", "FS10", CStr(106), RxBuf, "", "READ")
-        myFS10.CalMaxFlow = RxBuf
+        CalMaxFlow = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
         FlowMeterComm("UNIVERSAL", "FS10", CStr(95), RxBuf, "", "READ")
         myFS10.C1_1 = RxBuf

@@ -1,4 +1,4 @@
-Namespace WindowsApplication1
+Namespace FS10PCInterface
 Public Class Button
     Dim JustLoaded As Boolean
 
@@ -8,7 +8,7 @@ Public Class Button
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        UtilitiesForm.Show()
+        GENUtilitiesForm.Show()
         Me.Dispose()
     End Sub
 

@@ -1,4 +1,4 @@
-Namespace WindowsApplication1
+Namespace FS10PCInterface
 ''' <summary>
 ''' Fits first- to third-order polynomials to up to five pairs of meter reading and actual value.
 ''' </summary>
@@ -199,7 +199,7 @@ Public Class CalcKFactorsForm
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        UtilitiesForm.Show()
+        GENUtilitiesForm.Show()
         Me.Dispose()
     End Sub
 End Class

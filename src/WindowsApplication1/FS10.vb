@@ -4,7 +4,7 @@ Imports System
 Imports System.Drawing.Printing
 
 
-Namespace WindowsApplication1
+Namespace FS10PCInterface
 ''' <summary>
 ''' Every setting is held as text, with no parsing or range checks here, so callers convert to and
 ''' from numbers themselves.

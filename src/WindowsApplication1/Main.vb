@@ -969,7 +969,7 @@ EndApp:
         Else
             Wait(0.1)
         End If
-        Seconds = Timer
+        Seconds = Microsoft.VisualBasic.Timer
 
         Do Until InStr(Msg, REPLY) > 0
             iReply = MainForm.SerialPort1.BytesToRead
@@ -978,7 +978,7 @@ EndApp:
             ' holds earlier data.
             Msg = Msg & Left(Format(Serial_Port_Input), iLoop)
             Msg1 = Msg
-            If Timer - Seconds > MaxWaitTime Then
+            If Microsoft.VisualBasic.Timer - Seconds > MaxWaitTime Then
                 ' A timeout marks the exchange as failed so FlowMeterComm reconnects and retries.
                 ' The two REPLY markers named here are the exception.
                 If UCase(REPLY) <> "(GET INCOMING)" And UCase(REPLY) <> "(GET CALPARAMS)" Then FlowMeter.DataType = 0
@@ -996,9 +996,9 @@ EndApp:
 
     Sub Wait(ByVal wait_time As Single)
         Dim Seconds, NewTime As Single
-        Seconds = Timer
+        Seconds = Microsoft.VisualBasic.Timer
         Do
-            NewTime = Timer
+            NewTime = Microsoft.VisualBasic.Timer
             ' Timer restarts at zero at midnight, and moving the start back a day keeps the target
             ' reachable. Example: a 0.1 s wait starts at 86399.95; Timer then reads 0.02, the
             ' start becomes -0.05, and the wait ends at 0.05. The loop keeps the calling thread

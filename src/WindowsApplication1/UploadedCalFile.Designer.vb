@@ -1,4 +1,4 @@
-Namespace WindowsApplication1
+Namespace FS10PCInterface
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class UploadedCalFile
     Inherits System.Windows.Forms.Form

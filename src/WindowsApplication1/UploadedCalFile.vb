@@ -1,4 +1,4 @@
-Namespace WindowsApplication1
+Namespace FS10PCInterface
 ''' <summary>
 ''' Read-only summary of the calibration values held in myFS10, shown after they are saved. The
 ''' designer turns off the control box, so the CLOSE button is the only way out.

@@ -1,0 +1,6 @@
+Namespace FS10PCInterface
+' QuickSetupNotes' HOME disposes this form; nothing else uses it.
+Public Class QuickSetupForm
+    Inherits System.Windows.Forms.Form
+End Class
+End Namespace
