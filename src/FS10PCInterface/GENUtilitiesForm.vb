@@ -22,6 +22,10 @@ Public Class GENUtilitiesForm
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             FiletoSaveLocation = SaveFileDialog1.FileName
             UploadForm.ShowDialog()
+            ' Mono leaves the other forms disabled when a modal form disposes itself, as UploadForm
+            ' and UploadedCalFile do.
+            MainForm.Enabled = True
+            Me.Enabled = True
         End If
     End Sub
 

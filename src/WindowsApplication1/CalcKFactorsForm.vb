@@ -61,20 +61,20 @@ Public Class CalcKFactorsForm
             ' already mapped to "0", are skipped. A zero actual value would make the later
             ' percentage error divide by zero.
             If Not TextBoxVal = "" And Not TextBoxValY = "" And Not TextBoxVal = "0" And Not TextBoxValY = "0" And IsNumeric(TextBoxVal) And IsNumeric(TextBoxValY) Then
-                ' Accepted pairs are stored at their row number, while NumData counts only the
+                ' Accepted pairs are packed from index 1, so the first NumData entries are the
                 ' accepted pairs.
-                PolyReg.xVec(ctrlIndex) = CDbl(TextBoxVal)
-                PolyReg.yVec(ctrlIndex) = CDbl(TextBoxValY)
                 ctrlCount = ctrlCount + 1
+                PolyReg.xVec(ctrlCount) = CDbl(TextBoxVal)
+                PolyReg.yVec(ctrlCount) = CDbl(TextBoxValY)
             End If
         Next
         'set the number of data point
         PolyReg.NumData = ctrlCount
         'do regression for different order
         For OrderRegress = 1 To 3
-            ' An order is fitted only when the pair count is at least the order, so two pairs give
-            ' orders 1 and 2. Coefficient labels of an order not fitted keep their earlier text.
-            If OrderRegress <= PolyReg.NumData Then
+            ' An order is fitted only when the pair count exceeds the order, so two pairs give
+            ' order 1 only. Coefficient labels of an order not fitted keep their earlier text.
+            If OrderRegress < PolyReg.NumData Then
                 PolyReg.DegreePoly = OrderRegress
                 PolyReg.Regr()
                 Select Case OrderRegress
