@@ -366,7 +366,6 @@ Partial Class MainForm
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button4)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
-        Me.MaximizeBox = False
         Me.Location = New System.Drawing.Point(150, 100)
         Me.Name = "MainForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
