@@ -9,6 +9,7 @@ Public Class JobTests
         Connect()
         Dim saved = {Read(36), Read(37), Read(38)}
         Dim form = Global.My.MyProject.Forms.ConvFactorForm
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
         Try
             form.Show()
             form.optGPM.Checked = True
@@ -28,7 +29,17 @@ Public Class JobTests
             Assert.True(form.optRoundPipe.Checked)
             Assert.True(form.optInches.Checked)
             Assert.Equal("12.00", form.txtIDWidth.Text)
+            ' Where the PC writes 2,5 for 2.5, the meter still gets and gives back dots.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            form.txtIDWidth.Text = "2,5"
+            form.Button6.PerformClick()
+            form.Button3.PerformClick()
+            Assert.Equal("R,2.5,0,in", Read(38))
+            Assert.Equal(Val(Read(36)), ConvFactor)
+            form.Button7.PerformClick()
+            Assert.Equal("2,500", form.txtIDWidth.Text)
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
             form.Dispose()
             Write(36, saved(0)) : Write(37, saved(1)) : Write(38, saved(2))
             SerialCommOnOff(0)
@@ -122,6 +133,9 @@ Public Class JobTests
         Connect()
         Dim file = Path.GetTempFileName()
         Dim saved As New Dictionary(Of Integer, String)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        ' A PC whose culture writes 1,5 for 1.5 reads the meter's dots all the same.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Try
             For Each v In New Dictionary(Of Integer, String) From {{32, "SN-REPORT"}, {122, "0.25"}, {105, "1.5"}, {106, "75"}}
                 saved(v.Key) = Write(v.Key, v.Value)
@@ -132,7 +146,7 @@ Public Class JobTests
             Dim lines = IO.File.ReadAllLines(file)
             Assert.Contains("""Serial Number = SN-REPORT (*32)""", lines)
             Assert.Contains("""KFactor 1 = 0.25 (*122)""", lines)
-            Assert.Contains("""Cal Min Flow = 1.5 (*105)""", lines)
+            Assert.Contains("""Cal Min Flow = 1,5 (*105)""", lines)
             Assert.Contains("""Cal Max Flow = 75 (*106)""", lines)
             Dim shown = Global.My.MyProject.Forms.UploadedCalFile
             shown.Show()
@@ -140,6 +154,7 @@ Public Class JobTests
             Assert.Contains("Cal Max Flow = 75  (*106)", shown.TextBox1.Text)
             Assert.Contains("Serial Number = SN-REPORT  (*32)", shown.TextBox1.Text)
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
             Global.My.MyProject.Forms.UploadedCalFile.Dispose()
             Global.My.MyProject.Forms.UploadForm.Dispose()
             For Each v In saved : Write(v.Key, v.Value) : Next
@@ -165,6 +180,10 @@ Public Class JobTests
             GetCalParameters()
             Dim cal = Global.My.MyProject.Forms.CalParamForm
             Assert.Equal({"123.0", "7.5E-01", "0.250", "-4.000"}, {cal.Label32.Text, cal.Label21.Text, cal.Label35.Text, cal.Label38.Text})
+            ' A reading that fails to convert on every retry is shown as it came.
+            Write(238, "1E999")
+            GetMEASparams()
+            Assert.Equal("1E999", raw.lblTemp.Text)
         Finally
             For Each v In saved : Write(v.Key, v.Value) : Next
             SerialCommOnOff(0)
@@ -206,6 +225,14 @@ Public Class JobTests
         Assert.Equal({2.0, 3.0, -1.0}, {b(1), b(2), b(3)}, New Near())
         ' The first row of the inverse times the first column of the matrix gives 1.
         Assert.Equal(1.0, a(1, 1) * 2 + a(1, 2) * -3 + a(1, 3) * -2, 6)
+
+        ' More points than coefficients, fitted twice on one object.
+        Dim line As New Regression With {.NumData = 60}
+        For i = 1 To 60
+            line.xVec(i) = i : line.yVec(i) = 1 + 2 * i
+        Next
+        line.Regr() : line.Regr()
+        Assert.Equal({1.0, 2.0}, {CDbl(line.bVec(1)), CDbl(line.bVec(2))}, New Near())
 
         Dim cubic As New Bairstow With {.degree = 3}
         Dim p(100) As Double

@@ -17,6 +17,14 @@ Module Meter
         Return io
     End Function
 
+    ' Runs the call on a thread of its own and tells whether it ended in time, so that a call that
+    ' hangs, or waits on a message box, fails its test instead of blocking the run.
+    Function EndsWithin(ByVal seconds As Integer, ByVal run As Action) As Boolean
+        Dim worker As New Threading.Thread(Sub() run()) With {.IsBackground = True}
+        worker.Start()
+        Return worker.Join(seconds * 1000)
+    End Function
+
     ' Writes the value and returns the one it replaced.
     Function Write(ByVal number As Integer, ByVal value As String) As String
         Dim old As String = Read(number)

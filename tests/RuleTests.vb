@@ -120,6 +120,18 @@ Public Class RuleTests
         Finally
             Restore(saved)
         End Try
+        ' CLOSE shuts the port and returns, in this module and in the older one.
+        Dim closed As Boolean() = {}
+        Assert.True(EndsWithin(10, Sub()
+                                       Dim form = Connect(), io = ""
+                                       FlowMeterComm("CLOSE", "FS10", io, io)
+                                       Dim first = Not form.SerialPort1.IsOpen
+                                       SerialCommOnOff(1)
+                                       WindowsApplication1.Main.FlowMeterComm("CLOSE", "FS10", io, io)
+                                       closed = {first, Not form.SerialPort1.IsOpen}
+                                       form.Dispose()
+                                   End Sub))
+        Assert.Equal({True, True}, closed)
     End Sub
 
     <Fact>
@@ -147,8 +159,16 @@ Public Class RuleTests
         Dim form = Global.My.MyProject.Forms.CalcKFactorsForm
         Try
             form.Show()
+            ' Before Calculate an order label has no pairs to fit.
+            Assert.True(EndsWithin(10, Sub() JobTests.ClickOrder(form, form.Label3)))
+            Assert.Equal("N/A", form.Label11.Text)
             form.txtX1.Text = "1" : form.txtY1.Text = "3"
+            form.txtX2.Text = "2" : form.txtY2.Text = "6"
             form.txtX3.Text = "3" : form.txtY3.Text = "7"
+            form.txtX4.Text = "4" : form.txtY4.Text = "11"
+            form.Button1.PerformClick()
+            form.txtX2.Text = "" : form.txtY2.Text = ""
+            form.txtX4.Text = "" : form.txtY4.Text = ""
             form.Button1.PerformClick()
             Assert.Equal({"1.0000000000", "2.0000000000"}, {form.lbl1K1.Text, form.lbl1K2.Text})
             Assert.Equal({"N/A", "N/A"}, {form.lbl2K1.Text, form.lbl3K1.Text})

@@ -9,9 +9,9 @@ Public Class Bairstow
     Private tol As Double = 0.000001
     Private nlim As Integer = 50 ' iteration limit
     Private r, s As Double       ' current guess
-    Private rt(20, 2) As Double  ' roots
+    Private rt(100, 2) As Double  ' roots
     ''' <summary>
-    ''' Roots accumulate across calls on one instance, because count is never reset.
+    ''' Each brstow call starts the root list again.
     ''' </summary>
     Private count As Integer = 0
 
@@ -75,6 +75,7 @@ Public Class Bairstow
         ' and store the polynomial in a
         r = 0
         s = 0
+        count = 0
         msp = n + 3
         For j = 0 To n
             a(j) = p(j)
@@ -127,11 +128,9 @@ Public Class Bairstow
             Else
                 ' Start over since the latest root is
                 ' probably very close to a previous root;
-                ' m is set to -1, because the m = m + 1 statement
-                ' will run before the next iteration
+                ' m keeps counting, so a determinant that stays zero (degree 0 or 1) ends at nlim
                 r = r + 1.0
                 s = s + 1.0
-                m = -1
             End If
             m = m + 1
         End While

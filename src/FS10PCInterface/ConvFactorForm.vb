@@ -10,7 +10,7 @@ Public Class ConvFactorForm
         Dim tempstring As String = ""
         Dim a As Single
 
-        If TextBox1.Text = "" Then
+        If Not IsNumeric(TextBox1.Text) Then
             MsgBox("An error occured during this opration", MsgBoxStyle.Critical)
             Exit Sub
         Else
@@ -31,7 +31,7 @@ Public Class ConvFactorForm
             ' current culture settings.
             tempstring = a.ToString(USculture)
             FlowMeterComm("ConversFactor", "FS10", tempstring, tempstring, "", "WRITE")
-            ConvFactor = CDbl(tempstring)
+            ConvFactor = Val(tempstring)
 
             ' This clears the saved-factor box so it cannot show a value from before this save.
             ' Verify fills it again.
@@ -55,18 +55,18 @@ Public Class ConvFactorForm
                 ID_DuctWidth = 0
             Else
                 a = CSng(txtIDWidth.Text)
-                ID_DuctWidth = a.ToString(USculture)
+                ID_DuctWidth = Val(a.ToString(USculture))
             End If
             If txtHeight.Text = "" Then
                 DuctHeight = 0
             Else
                 a = CSng(txtHeight.Text)
-                DuctHeight = a.ToString(USculture)
+                DuctHeight = Val(a.ToString(USculture))
             End If
 
             ' The meter stores the dimensions as shape,width,height,units. For example, a 2.5 inch
-            ' round pipe with an empty height box is sent as "R,2.5,0,in".
-            tempstring = PipeShape & "," & CStr(ID_DuctWidth) & "," & CStr(DuctHeight) & "," & UnitsLength
+            ' round pipe with an empty height box is sent as "R,2.5,0,in", whatever the PC's culture.
+            tempstring = PipeShape & "," & ID_DuctWidth.ToString(USculture) & "," & DuctHeight.ToString(USculture) & "," & UnitsLength
             FlowMeterComm("DIMENSIONS", "FS10", tempstring, tempstring, "", "WRITE")
 
             FlowMeterComm("EXIT_PASSWORD", "FS10", tempstring, tempstring, "", "READ")
@@ -107,7 +107,7 @@ Public Class ConvFactorForm
             End If
 
             If PipeShape <> "0" And InStr(tempstring, ",") Then
-                ID_DuctWidth = Microsoft.VisualBasic.Left(tempstring, InStr(tempstring, ",") - 1)
+                ID_DuctWidth = Val(Microsoft.VisualBasic.Left(tempstring, InStr(tempstring, ",") - 1))
                 If Len(tempstring) > InStr(tempstring, ",") Then
                     tempstring = Mid(tempstring, InStr(tempstring, ",") + 1)
                 End If
@@ -201,10 +201,10 @@ Public Class ConvFactorForm
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' A round pipe needs a nonzero ID. A square duct needs both width and height, and both
         ' must be nonzero.
-        If optRoundPipe.Checked = True AndAlso (txtIDWidth.Text = "" OrElse txtIDWidth.Text <> "" AndAlso CSng(txtIDWidth.Text) = 0) Then
+        If optRoundPipe.Checked = True AndAlso (Not IsNumeric(txtIDWidth.Text) OrElse CSng(txtIDWidth.Text) = 0) Then
             MsgBox("Please, enter pipe ID")
         ElseIf optSquareDuct.Checked Then
-            If txtHeight.Text = "" Or txtIDWidth.Text = "" Then
+            If Not IsNumeric(txtHeight.Text) Or Not IsNumeric(txtIDWidth.Text) Then
                 MsgBox("Please, enter duct dimension(s)")
             ElseIf (txtHeight.Text <> "" And CSng(txtHeight.Text) = 0) Or (txtIDWidth.Text <> "" And CSng(txtIDWidth.Text) = 0) Then
                 MsgBox("Please, enter duct dimension(s)")

@@ -21,8 +21,11 @@ Public Class ExpRegression
 
     Sub EvaluateX()
         Dim X1, Y1 As Double
-
-        X1 = InputBox("Interpolation (enter x value)")
+        Dim str1 As String
+        ' Cancel, or text that is not a number, ends the evaluation without a result.
+        str1 = InputBox("Interpolation (enter x value)")
+        If Not IsNumeric(str1) Then Exit Sub
+        X1 = CDbl(str1)
         Y1 = Exp(b(1)) * Exp(X1 * b(2))
         MsgBox("For x= " + Format(X1, "0.000") + vbNewLine + "y= " + Format(Y1, "0.000"))
     End Sub
@@ -31,6 +34,7 @@ Public Class ExpRegression
         Dim X1, Y1 As Double
         Dim str1 As String
         str1 = InputBox("Interpolation (enter y value)")
+        If Not IsNumeric(str1) Then Exit Sub
         Y1 = CDbl(str1)
         ' Inverts the fit. For b(1) = 0, b(2) = 1 and y = e this gives x = 1.
         X1 = Log(Y1 / Exp(b(1))) / b(2)

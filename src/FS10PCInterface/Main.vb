@@ -275,7 +275,7 @@ LoopHere:
 LastError:
         Count += 1
         If Count < 4 Then
-            GoTo LoopHere
+            Resume LoopHere
         Else
             Resume Next
         End If
@@ -1280,7 +1280,9 @@ LastError:
 
                     End Select
                 Case "CLOSE"
+                    ' Closing is not an exchange: it returns here, not into the retry below.
                     Call SerialCommOnOff(0)
+                    Exit Sub
             End Select
             ' Stalk sets DataType to 0 when no reply marker arrives in time. That case closes and
             ' reopens the port and counts one failed attempt. Any reply, even a partial one,
@@ -1364,7 +1366,8 @@ LastError:
         End If
 
         Dim Timer As Double
-        ' Timer is seconds since midnight; elapsed time is its difference from this start value.
+        ' Timer is seconds since midnight; elapsed time is its difference from this start value,
+        ' which moves back a day when Timer wraps at midnight, as in Wait.
         Timer = Microsoft.VisualBasic.Timer
 
         ' Polls in a tight loop with no sleep; only the first BytesRead characters of COMBuffer
@@ -1376,6 +1379,7 @@ LastError:
 
             Stalk = COMBufferStr
 
+            If Microsoft.VisualBasic.Timer < Timer Then Timer = Timer - 86400#
             If Microsoft.VisualBasic.Timer - Timer > MaxWaitTime Then
                 ' Only these two reply markers are exempt from flagging failure; with ">" a
                 ' timeout always marks the attempt as failed.

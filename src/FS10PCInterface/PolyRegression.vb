@@ -119,8 +119,11 @@ Public Class PolyRegression
                         j = j + 1
                         k = 0
                         For m = 1 To l
-                            k = k + 1
-                            If FitTerm(m) Then covar(j, k) = covar(j, k) + delta * afunc(m)
+                            ' Held terms have no column, so k counts fitted terms only.
+                            If FitTerm(m) Then
+                                k = k + 1
+                                covar(j, k) = covar(j, k) + delta * afunc(m)
+                            End If
                         Next m
                         dummy(j) = dummy(j) + sum * delta
                     End If
@@ -244,8 +247,8 @@ Public Class PolyRegression
         Dim afunc(20) As Double
 
         str1 = InputBox("Interpolation (enter x value)")
-        ' CDbl throws on text that is not a number, including the empty string that a cancelled
-        ' InputBox returns.
+        ' Cancel, or text that is not a number, ends the evaluation without a result.
+        If Not IsNumeric(str1) Then Exit Sub
         X1 = CDbl(str1)
         funcs(X1, afunc, Degree + 1)
         Y1 = 0
@@ -268,6 +271,7 @@ Public Class PolyRegression
         Dim NewRegr As New Bairstow
 
         str1 = InputBox("Interpolation (enter y value)")
+        If Not IsNumeric(str1) Then Exit Sub
         Y1 = CDbl(str1)
 
         NewRegr.degree = Degree

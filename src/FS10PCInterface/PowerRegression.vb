@@ -23,8 +23,11 @@ Public Class PowerRegression
 
     Sub EvaluateX()
         Dim X1, Y1 As Double
-
-        X1 = InputBox("Interpolation (enter x value)")
+        Dim str1 As String
+        ' Cancel, or text that is not a number, ends the evaluation without a result.
+        str1 = InputBox("Interpolation (enter x value)")
+        If Not IsNumeric(str1) Then Exit Sub
+        X1 = CDbl(str1)
         Y1 = Exp(b(1)) * X1 ^ b(2)
         MsgBox("For x= " + Format(X1, "0.000") + vbNewLine + "y= " + Format(Y1, "0.000"))
     End Sub
@@ -32,6 +35,7 @@ Public Class PowerRegression
         Dim X1, Y1 As Double
         Dim str1 As String
         str1 = InputBox("Interpolation (enter y value)")
+        If Not IsNumeric(str1) Then Exit Sub
         Y1 = CDbl(str1)
         ' Inverts the fit. For b(1) = 0, b(2) = 2 and y = 9 this gives x = 3.
         X1 = Pow(Y1 / Exp(b(1)), 1 / b(2))

@@ -77,11 +77,13 @@ Public Class Regression
     Public Sub BuildMat()
         ' Builds the matrix used in regression
         Dim i, j, k As Integer
-        For i = 1 To n
-            For j = 1 To n
+        For i = 1 To 2
+            b(i) = 0
+            For j = 1 To 2
                 If (i + j > 2) Then
-                    ' Sums are added onto whatever is already stored, so a and b must start at
-                    ' zero.
+                    ' Each sum starts at zero, as after Regr a and b hold the inverse and the
+                    ' coefficients.
+                    a(i, j) = 0
                     For k = 1 To n
                         a(i, j) = a(i, j) + x(k) ^ (i + j - 2)
                     Next k

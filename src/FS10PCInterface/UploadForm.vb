@@ -75,10 +75,10 @@ Public Class UploadForm
         myFS10.CustTempUnits = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
         FlowMeterComm("UNIVERSAL", "FS10", CStr(105), RxBuf, "", "READ")
-        CalMinFlow = RxBuf
+        CalMinFlow = Val(RxBuf)
         ProgressBar1.Value = ProgressBar1.Value + 1
         FlowMeterComm("UNIVERSAL", "FS10", CStr(106), RxBuf, "", "READ")
-        CalMaxFlow = RxBuf
+        CalMaxFlow = Val(RxBuf)
         ProgressBar1.Value = ProgressBar1.Value + 1
         FlowMeterComm("UNIVERSAL", "FS10", CStr(95), RxBuf, "", "READ")
         myFS10.C1_1 = RxBuf

@@ -14,6 +14,9 @@ Public Class Button
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
 
+        ' Only the user's new choice is written: not the form's own setting on Load, nor the
+        ' choice being unchecked.
+        If Not JustLoaded Or Not RadioButton1.Checked Then Exit Sub
         Dim FacPass As String
         Dim ButtonTimeout As String
         ' MyFirmwVer picks the unit: 0 takes milliseconds ("3000"), 1 takes seconds ("3").
@@ -34,6 +37,7 @@ Public Class Button
 
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
 
+        If Not JustLoaded Or Not RadioButton2.Checked Then Exit Sub
         Dim FacPass As String
         Dim ButtonTimeout As String
         ' Same units as RadioButton1: 10 seconds is "10000" or "10".
@@ -51,6 +55,7 @@ Public Class Button
 
     Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
 
+        If Not JustLoaded Or Not RadioButton3.Checked Then Exit Sub
         Dim FacPass As String
         FlowMeterComm("FACTORY_PASSWORD", "FS10", FacPass, FacPass, "", "READ")
         FlowMeterComm("UI_ENABLE", "FS10", "1", FacPass, "", "WRITE")

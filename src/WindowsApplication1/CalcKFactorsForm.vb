@@ -57,10 +57,10 @@ Public Class CalcKFactorsForm
                     Exit For
                 End If
             Next
-            ' A pair is used only when both values are numeric and nonzero, so blank boxes,
-            ' already mapped to "0", are skipped. A zero actual value would make the later
-            ' percentage error divide by zero.
-            If Not TextBoxVal = "" And Not TextBoxValY = "" And Not TextBoxVal = "0" And Not TextBoxValY = "0" And IsNumeric(TextBoxVal) And IsNumeric(TextBoxValY) Then
+            ' A pair is used only when both values are numeric and nonzero (also when written
+            ' "0.0"), so blank boxes, already mapped to "0", are skipped. A zero actual value
+            ' would make the later percentage error divide by zero.
+            If IsNumeric(TextBoxVal) AndAlso IsNumeric(TextBoxValY) AndAlso CDbl(TextBoxVal) <> 0 AndAlso CDbl(TextBoxValY) <> 0 Then
                 ' Accepted pairs are packed from index 1, so the first NumData entries are the
                 ' accepted pairs.
                 ctrlCount = ctrlCount + 1
@@ -73,7 +73,7 @@ Public Class CalcKFactorsForm
         'do regression for different order
         For OrderRegress = 1 To 3
             ' An order is fitted only when the pair count exceeds the order, so two pairs give
-            ' order 1 only. Coefficient labels of an order not fitted keep their earlier text.
+            ' order 1 only. Coefficient labels of an order not fitted show N/A.
             If OrderRegress < PolyReg.NumData Then
                 PolyReg.DegreePoly = OrderRegress
                 PolyReg.Regr()
@@ -94,6 +94,10 @@ Public Class CalcKFactorsForm
                         lbl3K3.Text = Format(PolyReg.bVec(3), "0.0000000000")
                         lbl3K4.Text = Format(PolyReg.bVec(4), "0.0000000000")
                 End Select
+            Else
+                For Each ctrl In Controls
+                    If ctrl.Name.StartsWith("lbl" & OrderRegress & "K") Then ctrl.Text = "N/A"
+                Next
             End If
         Next
         ' Kept so that clicking an order label can refit the same data without re-reading the text
@@ -107,7 +111,9 @@ Public Class CalcKFactorsForm
         Dim ctrl1 As Control
         Dim ctrl2 As Control
         ' The order comes from the first character of the clicked label, so its text must keep the
-        ' leading digit of "1st", "2nd" or "3rd".
+        ' leading digit of "1st", "2nd" or "3rd". As on Calculate, an order needs more pairs than
+        ' its number.
+        If Val(Strings.Left(sender.text, 1)) >= PolyReg2.NumData Then Exit Sub
         Select Case Strings.Left(sender.text, 1)
             Case "1"
                 Label3.ForeColor = Drawing.Color.Red

@@ -892,7 +892,9 @@ EndApp:
                     End Select
 
                 Case "CLOSE"
+                    ' Closing is not an exchange: it returns here, not into the retry below.
                     SerialCommOnOff(0)
+                    Exit Sub
 
             End Select
 
@@ -978,6 +980,9 @@ EndApp:
             ' holds earlier data.
             Msg = Msg & Left(Format(Serial_Port_Input), iLoop)
             Msg1 = Msg
+            ' Timer wraps to zero at midnight; moving the start back a day, as Wait does, keeps
+            ' the timeout reachable.
+            If Microsoft.VisualBasic.Timer < Seconds Then Seconds = Seconds - 86400
             If Microsoft.VisualBasic.Timer - Seconds > MaxWaitTime Then
                 ' A timeout marks the exchange as failed so FlowMeterComm reconnects and retries.
                 ' The two REPLY markers named here are the exception.
