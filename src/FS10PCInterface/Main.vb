@@ -1280,7 +1280,7 @@ LastError:
 
                     End Select
                 Case "CLOSE"
-                    ' Closing is not an exchange: it returns here, not into the retry below.
+                    ' Closing is not an exchange, so it returns at once instead of entering the retry below.
                     Call SerialCommOnOff(0)
                     Exit Sub
             End Select

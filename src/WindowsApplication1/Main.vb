@@ -892,7 +892,7 @@ EndApp:
                     End Select
 
                 Case "CLOSE"
-                    ' Closing is not an exchange: it returns here, not into the retry below.
+                    ' Closing is not an exchange, so it returns at once instead of entering the retry below.
                     SerialCommOnOff(0)
                     Exit Sub
 
