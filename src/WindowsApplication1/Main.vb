@@ -97,7 +97,6 @@ Module Main
     Sub GetMEASparams()
         ' Reads *MEAS and fills the raw values form. Does nothing in Development mode.
         Dim R, dR, ADCrawCnt, TcdR, PCEDdR, RefR, Temp, Press, AFC, FlowFPS, FlowCust, MeasTemp As String
-        Dim val1 As Double
         If Development = True Then Exit Sub
         FlowMeterComm("MEAS", "FS10", R, R, , "READ")
         ' Each Mid cuts R just past the tag found, so the next search only looks further on, and
@@ -107,48 +106,37 @@ Module Main
         ' Each value runs to the next carriage return. With none, Left gets -1 and throws, and
         ' this sub has no handler.
         ADCrawCnt = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(ADCrawCnt))
-        ADCrawCnt = Format(Val(ADCrawCnt), FormatOut(val1))
+        ADCrawCnt = Format(Val(ADCrawCnt), FormatOut(Val(ADCrawCnt)))
         R = Mid(R, InStr(R, "221=") + 4)
         Press = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(CDbl(Val(Press)))
-        Press = Format(Val(Press), FormatOut(val1))
+        Press = Format(Val(Press), FormatOut(Val(Press)))
         R = Mid(R, InStr(R, "223=") + 4)
         AFC = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(CDbl(Val(AFC)))
-        AFC = (Format(Val(AFC), FormatOut(val1)))
+        AFC = Format(Val(AFC), FormatOut(Val(AFC)))
         R = Mid(R, InStr(R, "224=") + 4)
         TcdR = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(TcdR))
-        TcdR = Format(Val(TcdR), FormatOut(val1))
+        TcdR = Format(Val(TcdR), FormatOut(Val(TcdR)))
         R = Mid(R, InStr(R, "227=") + 4)
         dR = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(dR))
-        dR = Format(Val(dR), FormatOut(val1))
+        dR = Format(Val(dR), FormatOut(Val(dR)))
         R = Mid(R, InStr(R, "228=") + 4)
         RefR = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(RefR))
-        RefR = Format(Val(RefR), FormatOut(val1))
+        RefR = Format(Val(RefR), FormatOut(Val(RefR)))
         R = Mid(R, InStr(R, "229=") + 4)
         PCEDdR = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(PCEDdR))
-        PCEDdR = Format(Val(PCEDdR), FormatOut(val1))
+        PCEDdR = Format(Val(PCEDdR), FormatOut(Val(PCEDdR)))
         R = Mid(R, InStr(R, "230=") + 4)
         Temp = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(Temp))
-        Temp = Format(Val(Temp), FormatOut(val1))
+        Temp = Format(Val(Temp), FormatOut(Val(Temp)))
         R = Mid(R, InStr(R, "232=") + 4)
         FlowFPS = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(FlowFPS))
-        FlowFPS = Format(Val(FlowFPS), FormatOut(val1))
+        FlowFPS = Format(Val(FlowFPS), FormatOut(Val(FlowFPS)))
         R = Mid(R, InStr(R, "233=") + 4)
         FlowCust = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(FlowCust))
-        FlowCust = Format(Val(FlowCust), FormatOut(val1))
+        FlowCust = Format(Val(FlowCust), FormatOut(Val(FlowCust)))
         R = Mid(R, InStr(R, "238=") + 4)
         MeasTemp = Left(R, InStr(R, vbCr) - 1)
-        val1 = CDbl(Val(MeasTemp))
-        MeasTemp = Format(Val(MeasTemp), FormatOut(val1))
+        MeasTemp = Format(Val(MeasTemp), FormatOut(Val(MeasTemp)))
 
         ' Values go to labels by position, not by name: 221 goes to lblRefADC, 224 to Label1 and
         ' 230 to lblTCdR. On PTG-only units, the 232 and 233 flows are replaced by "N/A".
@@ -224,7 +212,7 @@ Module Main
             Case Else
                 ' Other codes round code/10 up without adding 1; for example, "025" gives 3 and
                 ' "100" gives 10. A non-numeric or empty reply makes CDbl throw.
-                LEDs = CInt(Math.Ceiling(Val(CDbl(R) / 10)))
+                LEDs = CInt(Math.Ceiling(CDbl(R) / 10))
         End Select
         FlowMeterComm("OUTPUT_CONFIG", "FS10", R, R, , "READ")
         OutputMode = R
@@ -249,7 +237,7 @@ Module Main
             MyFirmwVer = 1
         End If
 
-        If TempUnitsF = CBool(0) Then MainForm.CheckBox1.Checked = False Else MainForm.CheckBox1.Checked = True
+        If TempUnitsF = False Then MainForm.CheckBox1.Checked = False Else MainForm.CheckBox1.Checked = True
 
         ' Register 95 is read through UNIVERSAL, which takes R as the register number and returns
         ' the value in it.
@@ -300,11 +288,9 @@ EndApp:
         ' Reads flow, temperature and LEDs and updates MainForm. On PTG-only units, flow is shown
         ' as a percent of the customer range.
         Dim R As String
-        Dim val1 As Double
         If Development = True Then Exit Sub
         FlowMeterComm("FLOW", "FS10", R, R, , "READ")
-        val1 = CDbl(Val(R))
-        R = Format(Val(R), FormatOut(val1))
+        R = Format(Val(R), FormatOut(Val(R)))
         If PTGonly = True Then
             ' R is the formatted text, so the percent is worked out from the rounded value and
             ' clamped to 0 and 100. Example: R "50.00" with ConvFactor 2 and a range of 0 to 100
@@ -314,13 +300,12 @@ EndApp:
             ElseIf R / ConvFactor >= CustMaxFlow Then
                 MainForm.Label3.Text = "100"
             Else
-                MainForm.Label3.Text = Format(CDbl(((R / ConvFactor - CustMinFlow) / (CustMaxFlow - CustMinFlow)) * 100), "#0.0")
+                MainForm.Label3.Text = Format(((R / ConvFactor - CustMinFlow) / (CustMaxFlow - CustMinFlow)) * 100, "#0.0")
             End If
         Else : MainForm.Label3.Text = R
         End If
         FlowMeterComm("TEMPERATURE", "FS10", R, R, , "READ")
-        val1 = CDbl(Val(R))
-        Temperature = Format(Val(R), TempFormatOut(val1))
+        Temperature = Format(Val(R), TempFormatOut(Val(R)))
         MainForm.Label4.Text = Temperature
 
         FlowMeterComm("LEDS", "FS10", R, R, , "READ")
@@ -335,7 +320,7 @@ EndApp:
             Case "080" : LEDs = 9
             Case "090" : LEDs = 10
             Case Else
-                LEDs = CInt(Math.Ceiling(Val(CDbl(R) / 10)))
+                LEDs = CInt(Math.Ceiling(CDbl(R) / 10))
         End Select
 
         If PTGonly = True Then
@@ -360,38 +345,32 @@ EndApp:
         FlowMeterComm("CALPARAMETERS", "FS10", R, R, , "READ")
         R = Mid(R, InStr(R, "089=") + 4)
         TypeCurve = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal1 As Double = CDbl(Val(TypeCurve))
-        TypeCurve = Format(Val(TypeCurve), FormatOut(ValueByVal1))
+        TypeCurve = Format(Val(TypeCurve), FormatOut(Val(TypeCurve)))
         CalParamForm.Label32.Text = TypeCurve
 
         R = Mid(R, InStr(R, "090=") + 4)
         R1 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal01 As Double = CDbl(Val(R1))
-        R1 = Format(Val(R1), FormatOut(ValueByVal01))
+        R1 = Format(Val(R1), FormatOut(Val(R1)))
         CalParamForm.Label39.Text = R1
 
         R = Mid(R, InStr(R, "091=") + 4)
         R2 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal2 As Double = CDbl(Val(R2))
-        R2 = Format(Val(R2), FormatOut(ValueByVal2))
+        R2 = Format(Val(R2), FormatOut(Val(R2)))
         CalParamForm.Label40.Text = R2
 
         R = Mid(R, InStr(R, "092=") + 4)
         R3 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal3 As Double = CDbl(Val(R3))
-        R3 = Format(Val(R3), FormatOut(ValueByVal3))
+        R3 = Format(Val(R3), FormatOut(Val(R3)))
         CalParamForm.Label33.Text = R3
 
         R = Mid(R, InStr(R, "093=") + 4)
         R4 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal4 As Double = CDbl(Val(R4))
-        R4 = Format(Val(R4), FormatOut(ValueByVal4))
+        R4 = Format(Val(R4), FormatOut(Val(R4)))
         CalParamForm.Label34.Text = R4
 
         R = Mid(R, InStr(R, "094=") + 4)
         R5 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal5 As Double = CDbl(Val(R5))
-        R5 = Format(Val(R5), FormatOut(ValueByVal5))
+        R5 = Format(Val(R5), FormatOut(Val(R5)))
         CalParamForm.Label31.Text = R5
 
         R = Mid(R, InStr(R, "095=") + 4)
@@ -436,28 +415,24 @@ EndApp:
 
         R = Mid(R, InStr(R, "105=") + 4)
         R16 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal16 As Double = CDbl(Val(R16))
-        R16 = Format(Val(R16), FormatOut(ValueByVal16))
+        R16 = Format(Val(R16), FormatOut(Val(R16)))
         CalParamForm.Label35.Text = R16
 
         R = Mid(R, InStr(R, "106=") + 4)
         R17 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal17 As Double = CDbl(Val(R17))
-        R17 = Format(Val(R17), FormatOut(ValueByVal17))
+        R17 = Format(Val(R17), FormatOut(Val(R17)))
         CalParamForm.Label36.Text = R17
 
         ' R8 and R9 are reused here for tags 107 and 108, after their earlier values have already
         ' been shown.
         R = Mid(R, InStr(R, "107=") + 4)
         R8 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal0 As Double = CDbl(Val(R8))
-        R8 = Format(Val(R8), FormatOut(ValueByVal0))
+        R8 = Format(Val(R8), FormatOut(Val(R8)))
         CalParamForm.Label37.Text = R8
 
         R = Mid(R, InStr(R, "108=") + 4)
         R9 = Left(R, InStr(R, vbCr) - 1)
-        Dim ValueByVal20 As Double = CDbl(Val(R9))
-        R9 = Format(Val(R9), FormatOut(ValueByVal20))
+        R9 = Format(Val(R9), FormatOut(Val(R9)))
         CalParamForm.Label38.Text = R9
     End Sub
     'Updates the meter flow range for units entered
@@ -950,7 +925,7 @@ EndApp:
         ' not find more than 1000 bytes waiting, or Read throws.
         Dim Serial_Port_Input(999) As Char
         Dim Seconds As Single
-        Dim Msg, Msg1 As String
+        Dim Msg As String
         ' Reads and drops any bytes already waiting, so leftover text from an earlier exchange is
         ' not taken as part of this reply. Msg is then cleared.
         iReply = MainForm.SerialPort1.BytesToRead
@@ -979,7 +954,6 @@ EndApp:
             ' Only the first iLoop characters come from this read; the rest of the buffer still
             ' holds earlier data.
             Msg = Msg & Left(Format(Serial_Port_Input), iLoop)
-            Msg1 = Msg
             ' Timer wraps to zero at midnight; moving the start back a day, as Wait does, keeps
             ' the timeout reachable.
             If Microsoft.VisualBasic.Timer < Seconds Then Seconds = Seconds - 86400
@@ -995,7 +969,7 @@ EndApp:
 
         ' The extra delay runs only after a successful exchange.
         If DelayTime > 0 And FlowMeter.DataType <> 0 Then Wait(DelayTime)
-        Return Msg1
+        Return Msg
     End Function
 #End Region
 
