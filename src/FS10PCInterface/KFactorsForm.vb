@@ -23,7 +23,7 @@ Public Class KFactorsForm
         For Each InObj In Me.Controls
             ' Pairs each SET button with its text box by the last character of both names (Button3
             ' with TextBox3), so renaming either control breaks the pairing.
-            If TypeOf (InObj) Is System.Windows.Forms.TextBox And InObj.Name.EndsWith(Microsoft.VisualBasic.Right(CStr(sender.name), 1)) Then
+            If TypeOf (InObj) Is System.Windows.Forms.TextBox And InObj.Name.EndsWith(Microsoft.VisualBasic.Right(sender.name, 1)) Then
                 If IsNumeric(InObj.Text) Then
                     TypIn = Double.Parse(InObj.Text, System.Globalization.CultureInfo.CurrentCulture)
                 Else
@@ -62,29 +62,29 @@ Public Class KFactorsForm
         Call FlowMeterComm("KFACTOR1", "FS10", arg1, arg1, "", "READ") 'always in LPS at LSB
         Label10.Text = arg1
         kfactinternal = Val(arg1) * ConvFactor
-        arg1 = Format(Val(kfactinternal), KfactFormatOut(Val(kfactinternal))) 'always displayed in display units at LSB
-        TextBox1.Text = arg1.ToString(System.Globalization.CultureInfo.CurrentCulture)
+        arg1 = Format(kfactinternal, KfactFormatOut(kfactinternal)) 'always displayed in display units at LSB
+        TextBox1.Text = arg1
 
         'Get K-factor 2 from module
         Call FlowMeterComm("KFACTOR2", "FS10", arg1, arg2, "", "READ")
         Label11.Text = arg1
         arg1 = Format(Val(arg1), KfactFormatOut(Val(arg1)))
-        TextBox2.Text = arg1.ToString(System.Globalization.CultureInfo.CurrentCulture)
+        TextBox2.Text = arg1
 
         'Get K-factor 3 from module
         Call FlowMeterComm("KFACTOR3", "FS10", arg1, arg1, "", "READ")
         Label12.Text = arg1
         kfactinternal = Val(arg1) / ConvFactor
-        arg1 = Format(Val(kfactinternal), KfactFormatOut(Val(kfactinternal)))
-        TextBox3.Text = arg1.ToString(System.Globalization.CultureInfo.CurrentCulture)
+        arg1 = Format(kfactinternal, KfactFormatOut(kfactinternal))
+        TextBox3.Text = arg1
 
         'Get K-factor 4 from module
         Call FlowMeterComm("KFACTOR4", "FS10", arg1, arg1, "", "READ")
         Label13.Text = arg1
         ' ^ binds tighter than /, so this divides by ConvFactor squared.
         kfactinternal = Val(arg1) / ConvFactor ^ 2
-        arg1 = Format(Val(kfactinternal), KfactFormatOut(Val(kfactinternal)))
-        TextBox4.Text = arg1.ToString(System.Globalization.CultureInfo.CurrentCulture)
+        arg1 = Format(kfactinternal, KfactFormatOut(kfactinternal))
+        TextBox4.Text = arg1
     End Sub
 
     Private Sub KFactorsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

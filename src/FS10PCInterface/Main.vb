@@ -365,7 +365,7 @@ LastError:
                 ElseIf CShort(TmpStr2) >= 90 Then
                     LEDs = 10
                 Else
-                    LEDs = Math.Ceiling(Val(CDbl(TmpStr2) / 10))
+                    LEDs = Math.Ceiling(CDbl(TmpStr2) / 10)
                 End If
             End If
 
@@ -507,7 +507,7 @@ LastError:
                 ElseIf CShort(TmpStr2) >= 90 Then
                     LEDs = 10
                 Else
-                    LEDs = Math.Ceiling(Val(CDbl(TmpStr2) / 10))
+                    LEDs = Math.Ceiling(CDbl(TmpStr2) / 10)
                     MainForm.Label3.Text = "Err" 'If out of manitude range display Err
                 End If
                 ' In PTG-only mode Label3 shows the LED reading as a whole-number percentage; CInt

@@ -38,168 +38,168 @@ Public Class UploadForm
         SerialCommOnOff(1)
         ' The number passed as text is the parameter code. The report prints the same code in
         ' brackets after each value: code 32 here is written as "Serial Number = ... (*32)".
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(32), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "32", RxBuf, "", "READ")
         myFS10.SerialNum = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(33), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "33", RxBuf, "", "READ")
         myFS10.SOnum = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(35), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "35", RxBuf, "", "READ")
         myFS10.TAG = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(36), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "36", RxBuf, "", "READ")
         myFS10.FlowFactor = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(112), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "112", RxBuf, "", "READ")
         myFS10.SwitchPt = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(37), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "37", RxBuf, "", "READ")
         myFS10.UnitCustUnits = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(107), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "107", RxBuf, "", "READ")
         myFS10.UnitCustMinFlow = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(108), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "108", RxBuf, "", "READ")
         myFS10.UnitCustMaxFlow = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(38), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "38", RxBuf, "", "READ")
         myFS10.LineSize = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(126), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "126", RxBuf, "", "READ")
         myFS10.CustMinTemp = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(127), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "127", RxBuf, "", "READ")
         myFS10.CustMaxTemp = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(49), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "49", RxBuf, "", "READ")
         myFS10.CustTempUnits = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(105), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "105", RxBuf, "", "READ")
         CalMinFlow = Val(RxBuf)
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(106), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "106", RxBuf, "", "READ")
         CalMaxFlow = Val(RxBuf)
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(95), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "95", RxBuf, "", "READ")
         myFS10.C1_1 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(96), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "96", RxBuf, "", "READ")
         myFS10.C2_1 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(97), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "97", RxBuf, "", "READ")
         myFS10.C3_1 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(98), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "98", RxBuf, "", "READ")
         myFS10.C4_1 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(99), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "99", RxBuf, "", "READ")
         myFS10.C5_1 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(94), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "94", RxBuf, "", "READ")
         myFS10.BreakPt = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(100), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "100", RxBuf, "", "READ")
         myFS10.C1_2 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(101), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "101", RxBuf, "", "READ")
         myFS10.C2_2 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(102), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "102", RxBuf, "", "READ")
         myFS10.C3_2 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(103), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "103", RxBuf, "", "READ")
         myFS10.C4_2 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(104), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "104", RxBuf, "", "READ")
         myFS10.C5_2 = RxBuf
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(92), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "92", RxBuf, "", "READ")
         myFS10.drMin = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(93), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "93", RxBuf, "", "READ")
         myFS10.drMax = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(89), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "89", RxBuf, "", "READ")
         myFS10.CalRef = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(90), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "90", RxBuf, "", "READ")
         myFS10.Tcslp = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(91), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "91", RxBuf, "", "READ")
         myFS10.Tcslp0 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(110), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "110", RxBuf, "", "READ")
         myFS10.MinDAC = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(111), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "111", RxBuf, "", "READ")
         myFS10.MaxDac = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(131), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "131", RxBuf, "", "READ")
         myFS10.IREF = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(132), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "132", RxBuf, "", "READ")
         myFS10.IACT = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(2), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "2", RxBuf, "", "READ")
         myFS10.EpromVer = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(80), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "80", RxBuf, "", "READ")
         myFS10.Bank = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(81), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "81", RxBuf, "", "READ")
         myFS10.BankID = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(122), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "122", RxBuf, "", "READ")
         myFS10.K1 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(123), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "123", RxBuf, "", "READ")
         myFS10.K2 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(124), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "124", RxBuf, "", "READ")
         myFS10.K3 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(125), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "125", RxBuf, "", "READ")
         myFS10.K4 = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(119), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "119", RxBuf, "", "READ")
         myFS10.Filter = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(10), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "10", RxBuf, "", "READ")
         myFS10.OutputMode = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(11), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "11", RxBuf, "", "READ")
         myFS10.FreqMaxOut = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(45), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "45", RxBuf, "", "READ")
         myFS10.RTDType = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(115), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "115", RxBuf, "", "READ")
         myFS10.FailSafe = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(113), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "113", RxBuf, "", "READ")
         myFS10.Hysteresis = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(114), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "114", RxBuf, "", "READ")
         myFS10.HysterEffect = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(120), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "120", RxBuf, "", "READ")
         myFS10.MaxHysteresis = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(116), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "116", RxBuf, "", "READ")
         myFS10.DelayOn = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(117), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "117", RxBuf, "", "READ")
         myFS10.DelayOff = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(121), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "121", RxBuf, "", "READ")
         myFS10.MaxDelay = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(46), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "46", RxBuf, "", "READ")
         myFS10.NamurEnable = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(47), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "47", RxBuf, "", "READ")
         myFS10.NamurLow = RxBuf
         ProgressBar1.Value = ProgressBar1.Value + 1
-        FlowMeterComm("UNIVERSAL", "FS10", CStr(48), RxBuf, "", "READ")
+        FlowMeterComm("UNIVERSAL", "FS10", "48", RxBuf, "", "READ")
         myFS10.NamurHigh = RxBuf
 
         ProgressBar1.Value = ProgressBar1.Value + 1
