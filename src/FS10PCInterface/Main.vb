@@ -1365,10 +1365,10 @@ LastError:
             Wait(0.1)
         End If
 
-        Dim Timer As Double
-        ' Timer is seconds since midnight; elapsed time is its difference from this start value,
+        Dim start_time As Double
+        ' Timer is seconds since midnight; elapsed time is its difference from start_time,
         ' which moves back a day when Timer wraps at midnight, as in Wait.
-        Timer = Microsoft.VisualBasic.Timer
+        start_time = Microsoft.VisualBasic.Timer
 
         ' Polls in a tight loop with no sleep; only the first BytesRead characters of COMBuffer
         ' are new on each pass.
@@ -1379,8 +1379,8 @@ LastError:
 
             Stalk = COMBufferStr
 
-            If Microsoft.VisualBasic.Timer < Timer Then Timer = Timer - 86400#
-            If Microsoft.VisualBasic.Timer - Timer > MaxWaitTime Then
+            If Microsoft.VisualBasic.Timer < start_time Then start_time = start_time - 86400#
+            If Microsoft.VisualBasic.Timer - start_time > MaxWaitTime Then
                 ' Only these two reply markers are exempt from flagging failure; with ">" a
                 ' timeout always marks the attempt as failed.
                 If UCase(REPLY) <> "(GET INCOMING)" And UCase(REPLY) <> "(GET CALPARAMS)" Then

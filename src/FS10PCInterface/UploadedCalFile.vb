@@ -8,7 +8,7 @@ Public Class UploadedCalFile
     ''' Runs once when the form loads, so the text reflects myFS10 at that moment and does not
     ''' refresh if the values change later.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub UploadedCalFile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TextBox1.Text = "CONTOSO FLOW SYSTEMS" & vbNewLine
         TextBox1.Text = TextBox1.Text & " " & vbNewLine
         ' The span is Customer Max Flow minus Customer Min Flow. For example, with Min 10 and Max
